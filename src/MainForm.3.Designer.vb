@@ -1,0 +1,49 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents FontToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents FontDialog1 As System.Windows.Forms.FontDialog
+    Friend WithEvents NavigatorToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents AddGroupToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents RemoveGroupToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents AddNodeToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents RemoveNodeToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents UndoToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents RedoToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents FindToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripPanel As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents WordCountStatusLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents PrintPreviewDialog1 As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PageSetupDialog1 As System.Windows.Forms.PageSetupDialog
+    Friend WithEvents IndentToolStripDropDownButton As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents IndentLeftToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HangingIndentToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FirstlineIndentToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IndentRightToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IndentBothToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ClearIndentsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BulletsToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents IncreaseIndentToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents DecreaseIndentToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SaveAsTemplateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportDocumentToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TextAlignToolStripDropDownButton As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents AlignLeftToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AlignCenterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AlignRightToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TextCaseToolStripDropDownButton As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents UPPERCASEToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LowercaseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SentenceCaseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TitleCaseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FormatToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FontToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class
