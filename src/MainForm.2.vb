@@ -120,14 +120,14 @@ Partial Public Class MainForm
     ''' includeHeaders is True.
     ''' </summary>
     Private Shared Sub AppendContent(ByVal box As RichTextBoxAdvanced, ByVal nodeData As NodeData, ByVal includeHeaders As Boolean)
-        If box.TextLength > 0 Then
-            box.AppendText(ControlChars.Lf)
+        box.Select(box.TextLength, 0)
+        If box.TextLength > 0 AndAlso Not box.Text.EndsWith(ControlChars.Lf) Then
+            box.SelectedText = ControlChars.Lf
         End If
         If includeHeaders Then
-            box.AppendText(nodeData.Caption & ControlChars.Lf)
+            box.SelectedText = nodeData.Caption & ControlChars.Lf
         End If
         If nodeData.Content.Length > 0 Then
-            box.Select(box.TextLength, 0)
             box.SelectedRtf = nodeData.Content
         End If
     End Sub
