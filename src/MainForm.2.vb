@@ -65,6 +65,8 @@ Partial Public Class MainForm
 
     End Sub
 
+#Region " Printing "
+
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim box As RichTextBoxAdvanced = Me.GetContentBoxed(Me._projectData.Groups, Me._includeHeaders)
 
@@ -131,6 +133,8 @@ Partial Public Class MainForm
             box.SelectedRtf = nodeData.Content
         End If
     End Sub
+
+#End Region
 
 #Region " Start "
 
