@@ -226,6 +226,7 @@ Partial Public Class MainForm
         Me.ContentBox.Enabled = selected IsNot Nothing
         If selected Is Nothing Then
             Me._selectedNode = Nothing
+            Me.ContentBox.Select(0, 0)
             Me.ContentBox.Clear()
         Else
             Me.Navigator1.SelectedNode = selected
@@ -241,6 +242,8 @@ Partial Public Class MainForm
         Me._clickedGroup = CType(Me._selectedNode.Parent, Group)
 
         Dim content As String = New NodeData(Me._projectData, Me.SelectedNodeId()).Content
+        ' Under Mono, a selection left from the last text breaks SelectionFont on the new one.
+        Me.ContentBox.Select(0, 0)
         If content.Length = 0 Then
             Me.ContentBox.Clear()
         Else

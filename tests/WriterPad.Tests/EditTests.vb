@@ -34,6 +34,26 @@ Public Class EditTests
     End Sub
 
     <Fact>
+    Public Sub StyleWorksAfterASelectionSetInCodeAndANewTextShown()
+        Using form As MainForm = OpenWithText("hello world")
+            form.AddNodeToolStripButton.PerformClick()
+            form.ContentBox.Text = "hi"
+            Pick(form, 0, 0)
+            form.ContentBox.Select(0, 11)
+            Pick(form, 0, 1)
+            form.BoldToolStripMenuItem.PerformClick()
+            Assert.True(form.BoldToolStripButton.Checked)
+
+            ' Removing the last item empties the editor.
+            form.RemoveNodeToolStripButton.PerformClick()
+            form.ContentBox.Select(0, 11)
+            form.RemoveNodeToolStripButton.PerformClick()
+            form.ItalicToolStripButton.PerformClick()
+            Assert.True(form.ItalicToolStripButton.Checked)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CaseCommandsChangeTheSelectionAndKeepItSelected()
         Using form As MainForm = OpenWithText("the FIRST one. and the second? yes")
             Dim commands As New Dictionary(Of ToolStripMenuItem, String) From {
