@@ -55,6 +55,8 @@ Partial Public Class MainForm
 
     Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.Click, PrintToolStripButton1.Click
         If Me.PrintDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            ' Mono's print preview leaves its own controller on the document.
+            Me.PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController()
             Me.PrintDocument1.Print()
         End If
     End Sub
