@@ -125,7 +125,11 @@ Partial Public Class MainForm
     ''' </summary>
     Private Shared Sub AppendContent(ByVal box As RichTextBoxAdvanced, ByVal nodeData As NodeData, ByVal includeHeaders As Boolean)
         box.Select(box.TextLength, 0)
-        If box.TextLength > 0 AndAlso Not box.Text.EndsWith(ControlChars.Lf) Then
+        If box.Text.EndsWith(ControlChars.Lf) Then
+            ' Mono writes no \par into Rtf for the line end that inserted RTF leaves, but does for a typed one.
+            box.Select(box.TextLength - 1, 1)
+        End If
+        If box.TextLength > 0 Then
             box.SelectedText = ControlChars.Lf
         End If
         If includeHeaders Then

@@ -81,7 +81,10 @@ Public Class FileTests
             form.DoFileAction(FileAction.Export, file)
             Assert.Equal("Item1" & vbLf & "alpha" & vbLf & "Item2" & vbLf & "beta", IO.File.ReadAllText(file).TrimEnd())
             form.DoFileAction(FileAction.Export, PathOf("book.rtf"))
-            Assert.Matches("^{\\rtf1.*Item1.*alpha.*Item2.*beta", IO.File.ReadAllText(PathOf("book.rtf")).Replace(vbLf, ""))
+            Using box As New RichTextBox()
+                box.LoadFile(PathOf("book.rtf"))
+                Assert.Equal("Item1" & vbLf & "alpha" & vbLf & "Item2" & vbLf & "beta", box.Text.TrimEnd())
+            End Using
         End Using
     End Sub
 
