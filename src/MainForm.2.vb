@@ -619,6 +619,8 @@ Partial Public Class MainForm
 
     Private Sub UndoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UndoToolStripMenuItem.Click, UndoToolStripButton.Click
         Me.ContentBox.Undo()
+        ' Under Mono, a selection set in code outlives Undo and breaks SelectionFont.
+        Me.ContentBox.Select(Me.ContentBox.SelectionStart, 0)
     End Sub
 
     Private Sub RedoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RedoToolStripMenuItem.Click, RedoToolStripButton.Click

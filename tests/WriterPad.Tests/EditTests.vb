@@ -54,6 +54,18 @@ Public Class EditTests
     End Sub
 
     <Fact>
+    Public Sub StyleWorksAfterUndoOfACaseCommand()
+        Using form As MainForm = OpenForm()
+            form.ContentBox.SelectedText = "Hello World"
+            form.SelectAllToolStripMenuItem.PerformClick()
+            form.LowercaseToolStripMenuItem.PerformClick()
+            form.UndoToolStripMenuItem.PerformClick()
+            form.BoldToolStripMenuItem.PerformClick()
+            Assert.True(form.BoldToolStripButton.Checked)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CaseCommandsChangeTheSelectionAndKeepItSelected()
         Using form As MainForm = OpenWithText("the FIRST one. and the second? yes")
             Dim commands As New Dictionary(Of ToolStripMenuItem, String) From {
