@@ -625,6 +625,8 @@ Partial Public Class MainForm
 
     Private Sub RedoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RedoToolStripMenuItem.Click, RedoToolStripButton.Click
         Me.ContentBox.Redo()
+        ' Under Mono, the text that Redo brings back is not drawn until the box repaints.
+        Me.ContentBox.Invalidate()
     End Sub
 
     Private Sub CutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CutToolStripMenuItem.Click, CutToolStripButton.Click
