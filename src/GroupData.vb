@@ -29,10 +29,8 @@ Public Class GroupData
 
     Public Property Index As Integer
         Get
-            ' Reading a null Index stores -1 in the row, so a mere read can move an Unchanged row
-            ' to Modified and make HasChanges true.
             If _GroupRow("Index") Is DBNull.Value Then
-                _GroupRow("Index") = -1
+                Return -1
             End If
             Return CInt(_GroupRow("Index"))
         End Get
@@ -44,7 +42,7 @@ Public Class GroupData
     Public Property Text As String
         Get
             If _GroupRow("Text") Is DBNull.Value Then
-                _GroupRow("Text") = String.Empty
+                Return String.Empty
             End If
             Return CStr(_GroupRow("Text"))
         End Get
@@ -56,7 +54,7 @@ Public Class GroupData
     Public Property Description As String
         Get
             If _GroupRow("Description") Is DBNull.Value Then
-                _GroupRow("Description") = String.Empty
+                Return String.Empty
             End If
             Return CStr(_GroupRow("Description"))
         End Get
@@ -119,9 +117,7 @@ Public Class GroupData
     Public Sub Save()
         Try
             If (HasChanges) Then
-                ' AcceptChanges runs on the whole table, so it commits pending changes of every
-                ' group, not only this one.
-                _ProjectData.GroupDataTable.AcceptChanges()
+                _GroupRow.AcceptChanges()
             End If
         Catch ex As Exception
             Throw
@@ -146,9 +142,11 @@ Public Class GroupData
     Public Sub Delete()
         Try
             _GroupRow.Delete()
-            ' Accepting right after Delete removes the row from the table at once, and also
-            ' commits any other pending group changes.
-            _ProjectData.GroupDataTable.AcceptChanges()
+            ' Accepting right after Delete removes the row from the table at once; a row added
+            ' since the last accept has left it already.
+            If _GroupRow.RowState = DataRowState.Deleted Then
+                _GroupRow.AcceptChanges()
+            End If
         Catch ex As Exception
             Throw
         End Try

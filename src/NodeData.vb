@@ -40,7 +40,7 @@ Public Class NodeData
     Public Property Index As Integer
         Get
             If _NodeRow("Index") Is DBNull.Value Then
-                _NodeRow("Index") = -1
+                Return -1
             End If
             Return CInt(_NodeRow("Index"))
         End Get
@@ -61,7 +61,7 @@ Public Class NodeData
     Public Property Key As String
         Get
             If _NodeRow("Key") Is DBNull.Value Then
-                _NodeRow("Key") = String.Empty
+                Return String.Empty
             End If
             Return CStr(_NodeRow("Key"))
         End Get
@@ -73,7 +73,7 @@ Public Class NodeData
     Public Property Caption As String
         Get
             If _NodeRow("Caption") Is DBNull.Value Then
-                _NodeRow("Caption") = String.Empty
+                Return String.Empty
             End If
             Return CStr(_NodeRow("Caption"))
         End Get
@@ -88,7 +88,7 @@ Public Class NodeData
     Public Property Content As String
         Get
             If _NodeRow("Content") Is DBNull.Value Then
-                _NodeRow("Content") = String.Empty
+                Return String.Empty
             End If
             Return CStr(_NodeRow("Content"))
         End Get
@@ -119,7 +119,9 @@ Public Class NodeData
     Public Sub Delete()
         Try
             _NodeRow.Delete()
-            _ProjectData.NodeDataTable.AcceptChanges()
+            If _NodeRow.RowState = DataRowState.Deleted Then
+                _NodeRow.AcceptChanges()
+            End If
         Catch ex As Exception
             Throw
         End Try

@@ -104,10 +104,12 @@ Public Class ProjectData
     ''' </summary>
     Private Overloads Sub Dispose() Implements IDisposable.Dispose
 
-        Me._ProjectDataSet.Dispose()
-        Me._ProjectDataTable.Dispose()
-        Me._GroupDataTable.Dispose()
-        Me._NodeDataTable.Dispose()
+        If Me._ProjectDataSet IsNot Nothing Then
+            Me._ProjectDataSet.Dispose()
+            Me._ProjectDataTable.Dispose()
+            Me._GroupDataTable.Dispose()
+            Me._NodeDataTable.Dispose()
+        End If
 
     End Sub
 
@@ -211,9 +213,9 @@ Public Class ProjectData
             Me._ProjectDataSet.AcceptChanges()
 
             If filePath.Length > 0 Then
-                ' The file's inline schema carries the column types, which is why SaveFile writes
-                ' it with WriteSchema.
-                Me._ProjectDataSet.ReadXml(filePath, XmlReadMode.ReadSchema)
+                ' The tables above already hold the column types, so the file's inline schema is
+                ' skipped: reading it would declare the same tables twice.
+                Me._ProjectDataSet.ReadXml(filePath, XmlReadMode.IgnoreSchema)
             Else
 
                 ' Each string is split on "|" into one value per column, in column order, and
@@ -308,7 +310,14 @@ Public Class ProjectData
 
         Try
 
-            Return Me
+            Dim projectData As New ProjectData()
+            projectData.ProjectDataSet = Me._ProjectDataSet.Copy()
+            projectData.ProjectDataTable = projectData.ProjectDataSet.Tables("WriterPadProject")
+            projectData.GroupDataTable = projectData.ProjectDataSet.Tables("Group")
+            projectData.NodeDataTable = projectData.ProjectDataSet.Tables("Node")
+            projectData.FileName = Me._FileName
+            projectData.FilePath = Me._FilePath
+            Return projectData
 
         Catch ex As Exception
 
@@ -365,10 +374,8 @@ Public Class ProjectData
 
     Public Property Title() As String
         Get
-            ' Replacing DBNull with an empty string modifies the row, so reading this property can
-            ' make HasChanges True.
             If Me._ProjectDataTable.Rows(0)("Title") Is DBNull.Value Then
-                Me._ProjectDataTable.Rows(0)("Title") = String.Empty
+                Return String.Empty
             End If
             Return CType(Me._ProjectDataTable.Rows(0)("Title"), String)
         End Get
@@ -380,7 +387,7 @@ Public Class ProjectData
     Public Property Author() As String
         Get
             If Me._ProjectDataTable.Rows(0)("Author") Is DBNull.Value Then
-                Me._ProjectDataTable.Rows(0)("Author") = String.Empty
+                Return String.Empty
             End If
             Return CType(Me._ProjectDataTable.Rows(0)("Author"), String)
         End Get
@@ -392,7 +399,7 @@ Public Class ProjectData
     Public Property Description() As String
         Get
             If Me._ProjectDataTable.Rows(0)("Description") Is DBNull.Value Then
-                Me._ProjectDataTable.Rows(0)("Description") = String.Empty
+                Return String.Empty
             End If
             Return CType(Me._ProjectDataTable.Rows(0)("Description"), String)
         End Get
@@ -431,9 +438,8 @@ Public Class ProjectData
     Public Property LastSelectedNodeId() As Integer
         Get
 
-            ' Like the string getters, this write of -1 can make HasChanges True.
             If Me._ProjectDataTable.Rows(0)("LastSelectedNodeId") Is DBNull.Value Then
-                Me._ProjectDataTable.Rows(0)("LastSelectedNodeId") = -1
+                Return -1
             End If
 
             Return CType(Me._ProjectDataTable.Rows(0)("LastSelectedNodeId"), Integer)
@@ -454,7 +460,7 @@ Public Class ProjectData
 
     Public Property GroupDataTable() As DataTable
         Get
-            Return Me._ProjectDataSet.Tables("Group")
+            Return Me._GroupDataTable
         End Get
         Set(ByVal Value As DataTable)
             Me._GroupDataTable = Value
@@ -463,7 +469,7 @@ Public Class ProjectData
 
     Public Property NodeDataTable() As DataTable
         Get
-            Return Me._ProjectDataSet.Tables("Node")
+            Return Me._NodeDataTable
         End Get
         Set(ByVal Value As DataTable)
             Me._NodeDataTable = Value

@@ -91,6 +91,16 @@ Public Class ProjectDataTests
     End Sub
 
     <Fact>
+    Public Sub ACopyIsEditedApartFromTheProject()
+        Dim projectData As New ProjectData()
+        Dim copy As ProjectData = projectData.Copy()
+        copy.Title = "Copy"
+        copy.Groups(0).Delete()
+        Assert.Equal("Untitled Project", projectData.Title)
+        Assert.Equal(1, projectData.Groups.Count)
+    End Sub
+
+    <Fact>
     Public Sub ItemsComeBackInIndexOrder()
         Dim projectData As New ProjectData()
         For Each index As Integer In {5, 2}
