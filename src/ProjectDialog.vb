@@ -26,8 +26,7 @@ Public Class ProjectDialog
         If TypeOf (My.User.CurrentPrincipal) Is WindowsPrincipal Then
 
             Dim parts() As String = Split(My.User.Name, "\")
-            Dim username As String = parts(1)
-            Return username
+            Return parts(1)
         Else
             Return My.User.Name
         End If
