@@ -727,6 +727,10 @@ Partial Public Class MainForm
     ''' The tool strip's style buttons follow the selection.
     ''' </summary>
     Private Sub ContentBox_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ContentBox.SelectionChanged
+        ' Under Mono, a selection set in code outlives a click or key that moves the caret and breaks SelectionFont.
+        If Me.ContentBox.SelectionLength = 0 Then
+            Me.ContentBox.SelectionLength = 0
+        End If
         Dim font As Font = If(Me.ContentBox.SelectionFont, Me.ContentBox.Font)
         Me.BoldToolStripButton.Checked = font.Bold
         Me.ItalicToolStripButton.Checked = font.Italic

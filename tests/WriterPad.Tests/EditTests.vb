@@ -83,6 +83,21 @@ Public Class EditTests
     End Sub
 
     <Fact>
+    Public Sub ClickBelowTheTextAfterFixSpacesOnAnItemShownAgain()
+        Using form As MainForm = OpenWithText("Then  rain  fell.")
+            form.AddNodeToolStripButton.PerformClick()
+            Pick(form, 0, 0)
+            form.FixSpacesToolStripMenuItem.PerformClick()
+            Dim click As New MouseEventArgs(MouseButtons.Left, 1, 5, form.ContentBox.Height - 5, 0)
+            For Each handler As String In {"OnMouseDown", "OnMouseUp"}
+                GetType(Control).GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form.ContentBox, {click})
+            Next
+            form.BoldToolStripButton.PerformClick()
+            Assert.True(form.BoldToolStripButton.Checked)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AlignmentIsSetOnTheSelection()
         Using form As MainForm = OpenWithText("Hello")
             form.AlignCenterToolStripMenuItem.PerformClick()
