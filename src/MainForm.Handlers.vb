@@ -646,6 +646,8 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub SelectAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectAllToolStripMenuItem.Click
+        ' Under Mono, SelectAll selects nothing while the caret is on an empty last line.
+        Me.ContentBox.Select(0, 0)
         Me.ContentBox.SelectAll()
     End Sub
 

@@ -20,6 +20,15 @@ Public Class EditTests
     End Sub
 
     <Fact>
+    Public Sub SelectAllWithTheCaretOnAnEmptyLastLine()
+        Using form As MainForm = OpenWithText("Hello" & vbLf)
+            form.ContentBox.Select(form.ContentBox.TextLength, 0)
+            form.SelectAllToolStripMenuItem.PerformClick()
+            Assert.StartsWith("Hello", form.ContentBox.SelectedText)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub BoldTogglesAndKeepsItalic()
         Using form As MainForm = OpenWithText("Hello world")
             form.ContentBox.Select(0, 5)
